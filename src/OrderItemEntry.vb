@@ -58,7 +58,7 @@ Public Class OrderItemEntry
 #Region "Event Handlers"
 
     Private Sub cmdBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
-        If ProductBrowse.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If ProductBrowse.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             'The TempProducts member will be automatically be populated with the returned record.
             RefreshUI(True)
         Else
@@ -91,14 +91,14 @@ Public Class OrderItemEntry
             'Set the primary key value in the OrderItems BO (any tied-to controls will automatically update!)
             OrderItems.orit_prod_pk = ProductsTemp.prod_pk
             'Set the DialogResult to OK and the main order form will take care of closing this form!
-            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         End If
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' Undo only the row added or edited here, leaving the other OrderItems rows alone.
         OrderItems.Undo(BusinessUndoType.CurrentRowOnly)
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 
     Private Sub nudQuantity_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudQuantity.ValueChanged

@@ -1,0 +1,50 @@
+Partial Public Class OrdersBO
+
+#Region " Constructors "
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        MyBase.New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+        AddHandlers()
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New(ByVal Container As System.ComponentModel.IContainer)
+        MyBase.New()
+
+        'Required for Windows.Forms Class Composition Designer support
+        Container.Add(Me)
+
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+        AddHandlers()
+    End Sub
+
+    Protected Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context)
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+        AddHandlers()
+    End Sub
+#End Region
+
+#Region "Rule Checking Event Handlers"
+    Private Sub AddHandlers()
+        AddHandler SetDefaultValues, AddressOf OrdersBO_SetDefaultValues
+    End Sub
+    ''' <summary>
+    ''' A new order is dated now; the customer key comes from the parent business object.
+    ''' </summary>
+    Private Sub OrdersBO_SetDefaultValues()
+        Me.or_Created = DateTime.Now
+    End Sub
+#End Region
+
+End Class
