@@ -38,6 +38,14 @@ Public Class CRMMain
         LaunchForm(GetType(ProductMaintenance))
     End Sub
 
+    Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ToolStripMenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem10.Click
+        MicroFour.StrataFrame.Messaging.MessageForm.ShowMessage(Me.GradientFormHeader1.Title, Me.GradientFormHeader1.DetailText, "", MicroFour.StrataFrame.Messaging.MessageFunction.OK, MicroFour.StrataFrame.Messaging.MessagingIcon.Information, MicroFour.StrataFrame.Messaging.MessagingSounds.None, -1)
+    End Sub
+
     Private Sub cmdOrders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOrders.Click
         LaunchForm(GetType(OrderEntry))
     End Sub
