@@ -114,10 +114,6 @@ Public Class CustomerTests
         End Using
     End Sub
 
-    Private Shared Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
-    End Function
-
     ''' <summary>Closing the form with unsaved changes asks to save them; Cancel keeps it open.</summary>
     <Fact>
     Public Sub ClosingWithChangesAsks()

@@ -36,9 +36,13 @@ Public Module TestSupport
     ''' timer), while the code that opens it runs.
     ''' </summary>
     Public Sub WhenShown(ByVal formName As String, ByVal action As Action(Of Form))
+        WhenShown(Function(f) f.Name = formName, action)
+    End Sub
+
+    Public Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Name = formName AndAlso x.Visible)
+                                   Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso match(x))
                                    If f Is Nothing Then Return
                                    timer.Stop()
                                    timer.Dispose()
@@ -54,6 +58,10 @@ Public Module TestSupport
                                      Find(Of Button)(f, "cmd" & answer).PerformClick()
                                  End Sub)
     End Sub
+
+    Public Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
 
     Public Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
         Return CType(parent.Controls.Find(name, True).First(), T)
