@@ -218,7 +218,7 @@ Partial Class OrderEntry
         ListViewPopulationSettings1.FormatColumns.AddRange(New MicroFour.StrataFrame.UI.ListViewPopulationColumn() {ListViewPopulationColumn1, ListViewPopulationColumn2, ListViewPopulationColumn3, ListViewPopulationColumn4, ListViewPopulationColumn5, ListViewPopulationColumn6, ListViewPopulationColumn7})
         ListViewPopulationSettings1.FormatString = "{0}"
         ListViewPopulationSettings1.MethodToExecute = "CopyDataFrom;MicroFour.StrataFrame.Business.BusinessLayerBase, MicroFour.StrataFrame.Business.BusinessCloneDataType"
-        ListViewPopulationSettings1.ValueMember = "orit_prod_pk"
+        ListViewPopulationSettings1.ValueMember = "orit_pk"
         Me.lvOrderDetail.PopulationDataSourceSettings = ListViewPopulationSettings1
         Me.lvOrderDetail.Size = New System.Drawing.Size(662, 161)
         Me.lvOrderDetail.TabIndex = 2

@@ -137,13 +137,13 @@ Public Class OrderEntry
     End Sub
 
     ''' <summary>
-    ''' RowTag holds orit_prod_pk, the list's value member. Columns 2, 3, 5 and 6 are "N/A"
+    ''' RowTag holds orit_pk, the list's value member. Columns 2, 3, 5 and 6 are "N/A"
     ''' placeholders in the designer and are filled here by index.
     ''' </summary>
     Private Sub lvOrderDetail_RowPopulating(ByVal e As MicroFour.StrataFrame.UI.Windows.Forms.RowPopulatingEventArgs) Handles lvOrderDetail.RowPopulating
 
         'Seek to our correct product row.
-        Me.Products.SeekToPrimaryKey(e.RowTag)
+        Me.Products.SeekToPrimaryKey(DirectCast(e.BusinessObject, OrderItemsBO).orit_prod_pk)
 
         'Set our new custom columns with values.
         e.Values.ItemByColumnIndex(2).DisplayValue = Me.Products.prod_Name
@@ -177,6 +177,7 @@ Public Class OrderEntry
     End Sub
 
     Private Sub tsiEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsiEdit.Click
+        Me.OrderItems.SeekToPrimaryKey(Me.lvOrderDetail.SelectedItems(0).Tag)
         If Me.OrderItemChildForm.ShowDialog(False) = Windows.Forms.DialogResult.OK Then
             'Refresh our related view.
             Me.lvOrderDetail.Requery()

@@ -86,7 +86,7 @@ Public Class OrderItemEntry
             'Make sure the product is added to the products table if we don't already have it.
             If Not Products.SeekToPrimaryKey(ProductsTemp.prod_pk) Then
                 ' Copy only when Products lacks this key, so the product row is not added twice.
-                Products.CopyDataFrom(ProductsTemp, BusinessCloneDataType.ClearAndFillFromDefaultView)
+                Products.CopyDataFrom(ProductsTemp, BusinessCloneDataType.AppendFromDefaultView)
             End If
             'Set the primary key value in the OrderItems BO (any tied-to controls will automatically update!)
             OrderItems.orit_prod_pk = ProductsTemp.prod_pk

@@ -191,6 +191,8 @@ Namespace MicroFour.StrataFrame.Business
         Private _ParentRelationship As IBusinessParentRelationship
         Private ReadOnly _Children As New List(Of BusinessLayerBase)
         Private ReadOnly _BrokenRules As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        Private _EditStart As DataRow
+        Private _EditStartValues As Object()
         Private _Formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
 
         Public Sub New()
@@ -578,6 +580,7 @@ Namespace MicroFour.StrataFrame.Business
             For Each col As DataColumn In table.Columns
                 row(col) = DefaultValue(col.DataType)
             Next
+            _EditStart = Nothing
             row(PrimaryKey) = _NextTemporaryKey
             _NextTemporaryKey -= 1
             If _ParentBusinessObject IsNot Nothing AndAlso ParentRelationship IsNot Nothing AndAlso _ParentBusinessObject.Count > 0 Then
@@ -590,13 +593,21 @@ Namespace MicroFour.StrataFrame.Business
             OnNavigated(BusinessNavigatedPosition.Absolute)
         End Sub
 
+        ''' <summary>Edits the current row; Undo of the current row goes back to its values at this point.</summary>
         Public Sub Edit()
-            If Count > 0 AndAlso _EditingState = BusinessEditingState.Idle Then SetEditingState(BusinessEditingState.Editing)
+            If Count = 0 Then Return
+            _EditStart = CurrentRow
+            _EditStartValues = CurrentRow.ItemArray
+            If _EditingState = BusinessEditingState.Idle Then SetEditingState(BusinessEditingState.Editing)
         End Sub
 
         Public Sub Undo(ByVal UndoType As BusinessUndoType)
             If UndoType = BusinessUndoType.CurrentRowOnly Then
-                If Count > 0 Then CurrentRow.RejectChanges()
+                If Count > 0 AndAlso CurrentRow Is _EditStart Then
+                    CurrentRow.ItemArray = _EditStartValues
+                ElseIf Count > 0 Then
+                    CurrentRow.RejectChanges()
+                End If
             Else
                 CurrentDataTable.RejectChanges()
             End If
@@ -627,7 +638,6 @@ Namespace MicroFour.StrataFrame.Business
                 row.AcceptChanges()
             Else
                 row.Delete()
-                If Not OnlyMarkAsDeleted Then row.AcceptChanges()
             End If
             If OnlyMarkAsDeleted AndAlso _EditingState = BusinessEditingState.Idle Then SetEditingState(BusinessEditingState.Editing)
             If Not OnlyMarkAsDeleted Then SettleEditingState()
@@ -753,7 +763,7 @@ Namespace MicroFour.StrataFrame.Business
             End Using
             table.AcceptChanges()
             SetEditingState(BusinessEditingState.Idle)
-            OnNavigated(BusinessNavigatedPosition.Absolute)
+            RaiseEvent CurrentDataChanged(Me, EventArgs.Empty)
             Return SaveUndoResult.Success
         End Function
 

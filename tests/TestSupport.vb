@@ -41,9 +41,14 @@ Public Module TestSupport
 
     Public Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
         Dim timer As New Timer With {.Interval = 50}
+        Dim seen As Form = Nothing
         AddHandler timer.Tick, Sub()
                                    Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso match(x))
-                                   If f Is Nothing Then Return
+                                   ' The form is taken on the tick after it is seen, once its dialog loop runs.
+                                   If f Is Nothing OrElse f IsNot seen Then
+                                       seen = f
+                                       Return
+                                   End If
                                    timer.Stop()
                                    timer.Dispose()
                                    action(f)
