@@ -82,4 +82,26 @@ Public Class MainMenuTests
         End Using
     End Sub
 
+    ''' <summary>At start, a saved connection that won't open is asked for; the one the user saves is used.</summary>
+    <Fact>
+    Public Sub AWrongConnectionIsAskedForAtStart()
+        Dim good As String = Environment.GetEnvironmentVariable("CRM_CONNECTIONS_FILE")
+        Dim wrong As String = IO.Path.GetTempFileName()
+        Dim cs As String = IO.File.ReadAllLines(good)(0).Substring(1)
+        IO.File.WriteAllText(wrong, "|Server=127.0.0.1;Port=1;Database=none;User ID=root;Password=;")
+        Environment.SetEnvironmentVariable("CRM_CONNECTIONS_FILE", wrong)
+        Try
+            WhenShown("ConnectionDialog", Sub(f)
+                                              Find(Of TextBox)(f, "txtConnection").Text = cs
+                                              Find(Of Button)(f, "cmdSave").PerformClick()
+                                          End Sub)
+            GetType(AppMain).GetMethod("SetDataSources", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+            Assert.Equal("|" & cs, IO.File.ReadAllText(wrong).Trim())
+            Assert.Null(New ProductsBO().GetProductName(-1))
+        Finally
+            Environment.SetEnvironmentVariable("CRM_CONNECTIONS_FILE", good)
+            IO.File.Delete(wrong)
+        End Try
+    End Sub
+
 End Class
