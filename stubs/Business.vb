@@ -717,11 +717,8 @@ Namespace MicroFour.StrataFrame.Business
                 If rows(i).RowState = DataRowState.Added OrElse rows(i).RowState = DataRowState.Modified Then
                     _Index = i
                     If Not CheckRulesOnIndexedRow() Then
-                        Dim broken As New Dictionary(Of String, String)(_BrokenRules)
-                        SetIndex(i, BusinessNavigatedPosition.Absolute)
-                        For Each rule In broken
-                            _BrokenRules(rule.Key) = rule.Value
-                        Next
+                        ' The bound controls show the row whose rules are broken, without a navigation.
+                        RaiseEvent CurrentDataChanged(Me, EventArgs.Empty)
                         RaiseEvent BrokenRulesChanged(Me, EventArgs.Empty)
                         Return SaveUndoResult.FailedValidation
                     End If
