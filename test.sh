@@ -34,6 +34,7 @@ for fw in net48 net472 net462 net452; do
   [ -f "$f" ] && { runner=$f; break; }
 done
 [ -n "$runner" ] || fail "xunit.runner.console 2.9.3 not found in the NuGet packages folder"
-# Forms are opened one test at a time: Mono's Windows Forms wants a single UI thread.
-xvfb-run -a mono "$runner" tests/bin/Release/net48/SampleCRMApplication.Tests.dll -parallel none -xml "$xml" ||
+# Forms are opened one test at a time: Mono's Windows Forms wants a single UI thread. A dialog
+# that no test answers would wait forever, so the run has a time limit.
+timeout 1200 xvfb-run -a mono "$runner" tests/bin/Release/net48/SampleCRMApplication.Tests.dll -parallel none -xml "$xml" ||
   fail "the test runner reported failures (exit $?)"
