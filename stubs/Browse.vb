@@ -192,14 +192,12 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
                 searchPanel.Controls.Add(cmdSearch)
                 AcceptButton = cmdSearch
 
-                Dim buttons As New Panel With {.Dock = DockStyle.Bottom, .Height = 36}
-                Dim cmdOK As New System.Windows.Forms.Button With {.Name = "cmdOK", .Text = "OK", .Anchor = AnchorStyles.Right Or AnchorStyles.Top}
-                Dim cmdCancel As New System.Windows.Forms.Button With {.Name = "cmdCancel", .Text = "Cancel", .DialogResult = DialogResult.Cancel, .Anchor = AnchorStyles.Right Or AnchorStyles.Top}
-                cmdOK.Location = New Point(ClientSize.Width - 170, 6)
-                cmdCancel.Location = New Point(ClientSize.Width - 85, 6)
+                Dim buttons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 36, .FlowDirection = FlowDirection.RightToLeft}
+                Dim cmdOK As New System.Windows.Forms.Button With {.Name = "cmdOK", .Text = "OK"}
+                Dim cmdCancel As New System.Windows.Forms.Button With {.Name = "cmdCancel", .Text = "Cancel", .DialogResult = DialogResult.Cancel}
                 AddHandler cmdOK.Click, Sub() Choose()
-                buttons.Controls.Add(cmdOK)
                 buttons.Controls.Add(cmdCancel)
+                buttons.Controls.Add(cmdOK)
                 CancelButton = cmdCancel
 
                 For Each column As BrowseColumnItem In Owner.BrowseResultsLayout.BrowseColumns
