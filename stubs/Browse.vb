@@ -255,11 +255,7 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
                 Dim rows As New List(Of ListViewItem)
                 If _Found.MoveFirst() Then
                     Do
-                        Dim values As Object() = layout.DisplayFieldNames.Select(Function(f) MicroFour.StrataFrame.UI.GetField(_Found, f)).ToArray()
-                        Dim e As New RowPopulatingEventArgs(_Found, _Found.CurrentRow.Item(_Found.PrimaryKeyFields(0)))
-                        For Each column As BrowseColumnItem In layout.BrowseColumns
-                            e.Values.Add(New RowValue(Nothing, column.Format(values)))
-                        Next
+                        Dim e As New RowPopulatingEventArgs(_Found, _Found.CurrentRow.Item(_Found.PrimaryKeyFields(0)), layout.DisplayFieldNames, layout.BrowseColumns)
                         _Owner.OnRowPopulating(e)
                         rows.Add(e.ToListViewItem())
                     Loop While _Found.MoveNext()

@@ -64,9 +64,7 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
 
     Public Class RowValue
         Public Property DisplayValue As String
-        Public ReadOnly Property Value As Object
-        Friend Sub New(ByVal Value As Object, ByVal DisplayValue As String)
-            Me.Value = Value
+        Friend Sub New(ByVal DisplayValue As String)
             Me.DisplayValue = DisplayValue
         End Sub
     End Class
@@ -85,9 +83,14 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
         Public Property ImageIndex As Integer = -1
         Public Property ImageKey As String = ""
         Public Property RowTag As Object
-        Friend Sub New(ByVal BO As BusinessLayerBase, ByVal Tag As Object)
+        ''' <summary>The row of the object's current row: each column's text over the display field values.</summary>
+        Friend Sub New(ByVal BO As BusinessLayerBase, ByVal Tag As Object, ByVal FieldNames As IEnumerable(Of String), ByVal Columns As IEnumerable(Of MicroFour.StrataFrame.UI.ListViewPopulationColumn))
             BusinessObject = BO
             RowTag = Tag
+            Dim fieldValues As Object() = FieldNames.Select(Function(f) MicroFour.StrataFrame.UI.GetField(BO, f)).ToArray()
+            For Each column As MicroFour.StrataFrame.UI.ListViewPopulationColumn In Columns
+                Values.Add(New RowValue(column.Format(fieldValues)))
+            Next
         End Sub
 
         ''' <summary>Makes a list item of the row: the first value is its text, the rest its sub-items.</summary>
@@ -136,12 +139,8 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
             Items.Clear()
             If bo.MoveFirst() Then
                 Do
-                    Dim values As Object() = settings.DisplayFieldNames.Select(Function(f) MicroFour.StrataFrame.UI.GetField(bo, f)).ToArray()
                     Dim tag As Object = If(settings.ValueMember <> "", MicroFour.StrataFrame.UI.GetField(bo, settings.ValueMember), Nothing)
-                    Dim e As New RowPopulatingEventArgs(bo, tag)
-                    For Each column As MicroFour.StrataFrame.UI.ListViewPopulationColumn In settings.FormatColumns
-                        e.Values.Add(New RowValue(Nothing, column.Format(values)))
-                    Next
+                    Dim e As New RowPopulatingEventArgs(bo, tag, settings.DisplayFieldNames, settings.FormatColumns)
                     RaiseEvent RowPopulating(e)
                     Items.Add(e.ToListViewItem())
                 Loop While bo.MoveNext()
