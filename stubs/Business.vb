@@ -612,6 +612,7 @@ Namespace MicroFour.StrataFrame.Business
                 CurrentDataTable.RejectChanges()
             End If
             _BrokenRules.Clear()
+            _Index = Math.Min(_Index, Count - 1)
             If UndoType = BusinessUndoType.AllRows Then SetEditingState(BusinessEditingState.Idle) Else SettleEditingState()
             SetIndex(Math.Max(0, Math.Min(_Index, Count - 1)), BusinessNavigatedPosition.Absolute)
             If Count = 0 Then SetIndex(-1, BusinessNavigatedPosition.Absolute)

@@ -189,10 +189,10 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
             If e.EditingState = BusinessEditingState.Adding AndAlso FocusControlOnAdd IsNot Nothing Then FocusControlOnAdd.Focus()
         End Sub
 
-        ''' <summary>Saves every business object of the form, parent before child.</summary>
+        ''' <summary>Saves every business object of the form that has changes or is being edited, parent before child.</summary>
         Public Function Save() As SaveUndoResult
             For Each bo As BusinessLayerBase In BusinessObjects
-                If bo.IsDirty Then
+                If bo.IsDirty OrElse bo.EditingState <> BusinessEditingState.Idle Then
                     Dim result As SaveUndoResult = bo.Save()
                     If result <> SaveUndoResult.Success Then Return result
                 End If

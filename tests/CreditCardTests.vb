@@ -73,6 +73,16 @@ Public Class CreditCardTests
             Tool(form, "Browse")
             Assert.Equal(New String() {"Visa Owner|xxxxxxxxxxxx1111|Visa|" & expiry}, Rows(form))
             Assert.False(form.cmdAdd.Enabled)
+
+            ' Only the cards change: a cancelled Add, then a second card; Save ends the customer's editing too.
+            Tool(form, "Edit")
+            InEditor("Never Saved", "340000000000009", seen, cancel:=True)
+            form.cmdAdd.PerformClick()
+            InEditor("Second Holder", "5500000000000004", seen)
+            form.cmdAdd.PerformClick()
+            Tool(form, "Save")
+            Assert.Equal(BusinessEditingState.Idle, form.Customers.EditingState)
+            Assert.Equal(2L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM CustomerCreditCards WHERE cc_cust_pk = @0", pk)))
         End Using
     End Sub
 
