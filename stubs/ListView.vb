@@ -119,7 +119,7 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
 
         ''' <summary>
         ''' Makes a business object of the settings' type, fills it with the method they name (its
-        ''' arguments from ListPopulating) and shows one item a row.
+        ''' arguments from ListPopulating) and shows one item a row, none of them selected.
         ''' </summary>
         Public Sub Requery()
             Dim settings As MicroFour.StrataFrame.UI.ListViewPopulationSettings = PopulationDataSourceSettings
@@ -135,6 +135,7 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
             Dim method As Reflection.MethodInfo = bo.GetType().GetMethods().First(Function(m) m.Name = parts(0).Trim() AndAlso m.GetParameters().Length = args.Parameters.Count)
             method.Invoke(bo, args.Parameters.Select(Function(p) p.Value).ToArray())
 
+            Dim hadSelection As Boolean = SelectedItems.Count > 0
             BeginUpdate()
             Items.Clear()
             If bo.MoveFirst() Then
@@ -146,6 +147,8 @@ Namespace MicroFour.StrataFrame.UI.Windows.Forms
                 Loop While bo.MoveNext()
             End If
             EndUpdate()
+            ' Clearing the items drops the selection without an event here, so it is raised.
+            If hadSelection Then OnSelectedIndexChanged(EventArgs.Empty)
             RaiseEvent AfterRequery()
         End Sub
 

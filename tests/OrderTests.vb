@@ -75,8 +75,10 @@ Public Class OrderTests
                                             Find(Of Button)(f, "cmdOK").PerformClick()
                                         End Sub)
             form.tsiAdd.PerformClick()
+            form.lvOrderDetail.Items(0).Selected = True
             InItemEntry(tea, 1)
             form.tsiAdd.PerformClick()
+            Assert.False(form.tsiEdit.Enabled OrElse form.tsiDelete.Enabled)
             Assert.Equal("True " & tea & " " & 20D.ToString("C"), seen.Single())
             Assert.Equal(New String() {
                 tea & "|About " & tea & "|2|" & 10D.ToString("C") & "|" & 20D.ToString("C"),
@@ -87,8 +89,10 @@ Public Class OrderTests
             form.lvOrderDetail.Items(0).Selected = True
             InItemEntry(Nothing, 3)
             form.tsiEdit.PerformClick()
+            Assert.False(form.tsiEdit.Enabled OrElse form.tsiDelete.Enabled)
             form.lvOrderDetail.Items(1).Selected = True
             form.tsiDelete.PerformClick()
+            Assert.False(form.tsiEdit.Enabled OrElse form.tsiDelete.Enabled)
             Assert.Equal(New String() {tea & "|About " & tea & "|3|" & 10D.ToString("C") & "|" & 30D.ToString("C"), tea & "|About " & tea & "|1|" & 10D.ToString("C") & "|" & 10D.ToString("C")}, Lines(form))
             Assert.Equal(40D.ToString("C"), form.dwOrderInfo.Items("OrderTotal").Value)
 
