@@ -37,7 +37,8 @@ CREATE TABLE CustomerCreditCards (
     -- Encrypted card number text.
     cc_CardNumber       TEXT         NOT NULL DEFAULT '',
     cc_Expiration       DATETIME     NOT NULL DEFAULT CURRENT_TIMESTAMP,
-    cc_VerificationCode VARCHAR(10)  NOT NULL DEFAULT '',
+    -- Encrypted verification code text.
+    cc_VerificationCode TEXT         NOT NULL DEFAULT '',
     cc_Created          DATETIME     NOT NULL DEFAULT CURRENT_TIMESTAMP,
     cc_Version          INT          NOT NULL DEFAULT 0,
     PRIMARY KEY (cc_pk),

@@ -238,10 +238,17 @@ Partial Public Class CustomerCreditCardsBO
     <MicroFour.StrataFrame.UI.Windows.Forms.BusinessFieldDisplayInEditor(), System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden), System.ComponentModel.Description("Security Verification Code")> _
      Public Property cc_VerificationCode() As System.String
         Get
-            Return CType(Me.CurrentRow("cc_VerificationCode"), System.String)
+            Dim MyValue As String = CType(Me.CurrentRow("cc_VerificationCode"), System.String)
+
+            If MyValue.Length = 0 Then
+                Return MyValue
+            Else
+                Return _3DES.Decrypt(MyValue)
+            End If
         End Get
         Set(ByVal value As System.String)
-            Me.CurrentRow("cc_VerificationCode") = value
+            ' An empty code stays empty, so the required field rule still sees it.
+            Me.CurrentRow("cc_VerificationCode") = If(String.IsNullOrEmpty(value), "", _3DES.Encrypt(value))
         End Set
     End Property
 
@@ -320,7 +327,7 @@ Partial Public Class CustomerCreditCardsBO
         _FieldLengths.Add("cc_NameOnCard", 50)
         _FieldLengths.Add("cc_CardNumber", -1)
         _FieldLengths.Add("cc_Expiration", 8)
-        _FieldLengths.Add("cc_VerificationCode", 10)
+        _FieldLengths.Add("cc_VerificationCode", -1)
         _FieldLengths.Add("cc_Created", 8)
         _FieldLengths.Add("cc_Version", 4)
 

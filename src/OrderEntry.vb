@@ -47,7 +47,7 @@ Public Class OrderEntry
         Dim arrAddressStrings() As String = Me.Customers.cust_FullAddress.Split(New [String]() {"" & Chr(13) + Chr(10)}, System.StringSplitOptions.RemoveEmptyEntries)
 
         'Clear the address lines left from a previously selected customer.
-        For x = 2 To 4
+        For x = 1 To 4
             Me.dwCustomerInfo.Items("Address" & x.ToString).Value = ""
         Next
 

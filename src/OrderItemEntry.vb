@@ -74,6 +74,7 @@ Public Class OrderItemEntry
             If ProductsTemp.Count > 0 Then
                 RefreshUI(True)
             Else
+                RefreshUI(False)
                 MessageForm.ShowMessage("The given SKU is not valid.")
             End If
         End If

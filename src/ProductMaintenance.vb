@@ -13,9 +13,7 @@ Public Class ProductMaintenance
     End Sub
 
     Private Sub Products_Navigated(ByVal e As MicroFour.StrataFrame.Business.NavigatedEventArgs) Handles Products.Navigated
-        If e.NavigatedPosition <> BusinessNavigatedPosition.Moved Then
-            Me.PictureBox1.Image = Products.prod_Image
-        End If
+        Me.PictureBox1.Image = Products.prod_Image
     End Sub
 
     Private Sub ProductBrowse_RowPopulating(ByVal e As MicroFour.StrataFrame.UI.Windows.Forms.RowPopulatingEventArgs) Handles ProductBrowse.RowPopulating
@@ -46,7 +44,7 @@ Public Class ProductMaintenance
                 Products.prod_Image = productImage
                 Me.PictureBox1.Image = productImage
             Catch ex As Exception
-
+                MsgBox("The selected file could not be loaded as an image." & ControlChars.CrLf & ex.Message)
             End Try
         End If
     End Sub

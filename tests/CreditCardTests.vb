@@ -25,7 +25,7 @@ Public Class CreditCardTests
         form.lstCards.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = name).Selected = True
     End Sub
 
-    ''' <summary>A new customer gets two cards, a wrong one is refused, one is edited and one deleted; after saving, the one card left reads back masked and is stored encrypted.</summary>
+    ''' <summary>A new customer gets two cards, a wrong one is refused, one is edited and one deleted; after saving, the one card left reads back masked and is stored encrypted, its code too.</summary>
     <Fact>
     Public Sub AddEditDeleteCardsAndSaveWithTheCustomer()
         TestSupport.Connect()
@@ -66,6 +66,7 @@ Public Class CreditCardTests
             Assert.Equal(1L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM CustomerCreditCards WHERE cc_cust_pk = @0", pk)))
             Dim stored As String = CStr(Scalar("SELECT cc_CardNumber FROM CustomerCreditCards WHERE cc_cust_pk = @0", pk))
             Assert.DoesNotContain("4111", stored)
+            Assert.NotEqual("123", CStr(Scalar("SELECT cc_VerificationCode FROM CustomerCreditCards WHERE cc_cust_pk = @0", pk)))
             form.Close()
 
             form = OpenFromMain(Of CustomerMaintenance)(main, "cmdCustomers")
@@ -73,6 +74,7 @@ Public Class CreditCardTests
             Tool(form, "Browse")
             Assert.Equal(New String() {"Visa Owner|xxxxxxxxxxxx1111|Visa|" & expiry}, Rows(form))
             Assert.False(form.cmdAdd.Enabled)
+            Assert.Equal("123", form.CustomerCreditCards.cc_VerificationCode)
 
             ' Only the cards change: a cancelled Add, then a second card; Save ends the customer's editing too.
             Tool(form, "Edit")

@@ -24,15 +24,17 @@ Public Class OrderTests
         bo.Save()
     End Sub
 
-    ''' <summary>Types a SKU into the item entry that opens next (leaving the box finds it), sets the quantity and clicks OK.</summary>
+    ''' <summary>Types each SKU (separated by spaces) into the item entry that opens next (leaving the box finds it), sets the quantity and clicks OK.</summary>
     Private Shared Sub InItemEntry(ByVal sku As String, ByVal quantity As Integer, Optional ByVal seen As List(Of String) = Nothing)
         WhenShown("OrderItemEntry", Sub(f)
                                         Dim ok As Button = Find(Of Button)(f, "cmdOK")
                                         If sku IsNot Nothing Then
                                             Dim box As Control = Find(Of Control)(f, "txtSku")
-                                            box.Focus()
-                                            box.Text = sku
-                                            ok.Parent.Parent.SelectNextControl(box, True, True, True, True)
+                                            For Each typed As String In sku.Split(" "c)
+                                                box.Focus()
+                                                box.Text = typed
+                                                ok.Parent.Parent.SelectNextControl(box, True, True, True, True)
+                                            Next
                                         End If
                                         Find(Of NumericUpDown)(f, "nudQuantity").Value = quantity
                                         If seen IsNot Nothing Then seen.Add(ok.Enabled & " " & Find(Of Control)(f, "Label7").Text & " " & Find(Of Control)(f, "lblSubtotal").Text)
@@ -114,7 +116,7 @@ Public Class OrderTests
         End Using
     End Sub
 
-    ''' <summary>An unknown SKU is refused with a message; Cancel with Yes undoes the order and saves nothing.</summary>
+    ''' <summary>An unknown SKU typed after a known one is refused with a message and disables OK; Cancel with Yes undoes the order and saves nothing.</summary>
     <Fact>
     Public Sub UnknownSkuAndCancelledOrder()
         Dim last As String = Unique("Can")
@@ -129,7 +131,7 @@ Public Class OrderTests
             Dim messages As New List(Of String)()
             Dim seen As New List(Of String)()
             Answer("OK", messages)
-            InItemEntry("NO-SUCH-SKU", 1, seen)
+            InItemEntry(pen & " NO-SUCH-SKU", 1, seen)
             form.tsiAdd.PerformClick()
             Assert.Contains("The given SKU is not valid.", messages.Single())
             Assert.StartsWith("False", seen.Single())
