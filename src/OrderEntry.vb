@@ -44,7 +44,7 @@ Public Class OrderEntry
         Me.dwCustomerInfo.Items("CustomerName").Value = Me.Customers.cust_FullName
 
         'The full address value contains carriage returns that need to be removed.
-        Dim arrAddressStrings() As String = Me.Customers.cust_FullAddress.Split(New [String]() {"" & Chr(13) + Chr(10)}, System.StringSplitOptions.RemoveEmptyEntries)
+        Dim arrAddressStrings() As String = Me.Customers.cust_FullAddress.Split(New String() {ControlChars.CrLf}, System.StringSplitOptions.RemoveEmptyEntries)
 
         'Clear the address lines left from a previously selected customer.
         For x = 1 To 4
@@ -159,7 +159,7 @@ Public Class OrderEntry
 
     Private Sub lvOrderDetail_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvOrderDetail.SelectedIndexChanged
 
-        Dim ItemSelected As Boolean = IIf(Me.lvOrderDetail.SelectedItems.Count > 0, True, False)
+        Dim ItemSelected As Boolean = Me.lvOrderDetail.SelectedItems.Count > 0
         EnableOrderItemButtons(ItemSelected)
 
     End Sub
@@ -238,7 +238,7 @@ Public Class OrderEntry
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
 
         'Verify that the user actually wants to cancel.
-        If MessageForm.ShowMessage("Are you sure?", "Are you sure you want to cancel?", "", CType(3, MessageFunction), CType(3, MessagingIcon), CType(7, MessagingSounds), -1) = CType(2, MessageFunctionType) Then
+        If MessageForm.ShowMessage("Are you sure?", "Are you sure you want to cancel?", "", MessageFunction.YesNo, MessagingIcon.Question, CType(7, MessagingSounds), -1) = MessageFunctionType.Yes Then
 
             'Undo changes.
             If Undo() = SaveUndoResult.Success Then
