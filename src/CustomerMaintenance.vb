@@ -138,15 +138,15 @@ Public Class CustomerMaintenance
     Private Sub SetCreditCardButtonState()
 
         ' Local Variables
-        Dim blnOrganizationSelected As Boolean
+        Dim blnCardSelected As Boolean
 
         ' Define if it is a valid selection in the listview
-        blnOrganizationSelected = (lstCards.SelectedItems.Count > 0)
+        blnCardSelected = (lstCards.SelectedItems.Count > 0)
 
         ' Set the buttons
         cmdAdd.Enabled = (Customers.EditingState <> BusinessEditingState.Idle)
-        cmdEdit.Enabled = (blnOrganizationSelected AndAlso Customers.EditingState <> BusinessEditingState.Idle)
-        cmdDelete.Enabled = (blnOrganizationSelected AndAlso Customers.EditingState <> BusinessEditingState.Idle)
+        cmdEdit.Enabled = (blnCardSelected AndAlso Customers.EditingState <> BusinessEditingState.Idle)
+        cmdDelete.Enabled = (blnCardSelected AndAlso Customers.EditingState <> BusinessEditingState.Idle)
 
     End Sub
 

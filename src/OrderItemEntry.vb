@@ -40,7 +40,7 @@ Public Class OrderItemEntry
         If ValidProduct Then
             ' Price times quantity, e.g. 2.50 x 3 = 7.50, shown in the current culture's currency
             ' format.
-            SubTotal = CType(ProductsTemp.prod_Price * nudQuantity.Value, Double)
+            SubTotal = ProductsTemp.prod_Price * nudQuantity.Value
             lblSubtotal.Text = SubTotal.ToString("C")
         Else
             lblSubtotal.Text = "..."
@@ -59,7 +59,7 @@ Public Class OrderItemEntry
 
     Private Sub cmdBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
         If ProductBrowse.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            'The TempProducts member will be automatically be populated with the returned record.
+            'The ProductsTemp member will be automatically be populated with the returned record.
             RefreshUI(True)
         Else
             RefreshUI(False)
