@@ -2,7 +2,7 @@ Imports MicroFour.StrataFrame.Business
 Imports MicroFour.StrataFrame.Data
 Imports MicroFour.StrataFrame.Tools
 
-''' <summary>Issue 3: the business objects of src/ read and write the test database.</summary>
+''' <summary>The business objects of src/ read and write the test database.</summary>
 Public Class BusinessObjectTests
 
     ''' <summary>Runs an INSERT on the test database and returns the new row's key.</summary>
